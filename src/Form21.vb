@@ -4,7 +4,7 @@ Public Class Form21
         Text = "平行線2"
     End Sub
 
-    'ℓ // m の間の点 P を ℓ 上の A，m 上の B と結ぶ。∠A = a，∠B = b（ℓ, m の右側とつくる角）の錯角の和で x = ∠APB = a + b。
+    'ℓ // m の間の点 P を ℓ 上の A，m 上の B と結ぶ。∠A = a，∠B = b（ℓ, m の右側とつくる角）。x = ∠APB は2つの錯角の和 a + b。
     Protected Overrides Function DrawProblem(g As Graphics, r As Rectangle) As Integer
         Dim a = Rand.Next(25, 66), b = Rand.Next(25, 66)
         Dim off = 1 / (Math.Tan(a * Math.PI / 180) + Math.Tan(b * Math.PI / 180))
