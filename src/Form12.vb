@@ -34,7 +34,7 @@ Public Class Form12
         'ここではPictureBox1の画像を印刷する
         Dim rectDest As Rectangle = e.MarginBounds
         ' The image is stretched to fill the margin rectangle, so its aspect ratio is not kept.
-        e.Graphics.DrawImage(PictureBox1.Image, rectDest)
+        If Not PictureBox1.Image Is Nothing Then e.Graphics.DrawImage(PictureBox1.Image, rectDest)
         ' False ends the job after this one page.
         e.HasMorePages = False 'ページは１枚
     End Sub
@@ -54,9 +54,9 @@ Public Class Form12
                 If Not .Image Is Nothing Then
                     'クリップボードにコピー
                     Clipboard.SetDataObject(.Image, True)
+                    MessageBox.Show("クリックボードにコピーしました。")
                 End If
             End With
-            MessageBox.Show("クリックボードにコピーしました。")
         End If
     End Sub
 End Class

@@ -131,6 +131,11 @@ Public Class ProgramTests
             Assert.Equal(Color.Red.ToArgb(), page.GetPixel(690, 940).ToArgb())
             Assert.Equal(Color.White.ToArgb(), page.GetPixel(145, 145).ToArgb())
             Assert.Equal(Color.White.ToArgb(), page.GetPixel(705, 955).ToArgb())
+            '画像がないときは白紙の1ページ
+            f.PictureBox1.Image = Nothing
+            e.HasMorePages = True
+            GetType(Form12).GetMethod("pd_PrintPage", Hidden).Invoke(f, {Nothing, e})
+            Assert.False(e.HasMorePages)
         End Using
     End Sub
 
